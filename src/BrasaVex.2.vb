@@ -276,7 +276,7 @@ Partial Public Class BrasaVex
         '
         'lblEmpfehlung
         '
-        Me.lblEmpfehlung.AutoSize = True
+        Me.lblEmpfehlung.AutoSize = False
         Me.lblEmpfehlung.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblEmpfehlung.Font = New System.Drawing.Font("Arial Narrow", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblEmpfehlung.Location = New System.Drawing.Point(15, 42)

@@ -1,8 +1,12 @@
 Imports System.Reflection
 
+' Windows Forms under Mono draws through libgdiplus, which takes one form at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
-''' Shows the main window the way the program does and types into it the way the user does: each
-''' key goes to the control as a WM_CHAR message, so the form's KeyPress handlers filter it first.
+''' Shows the main window the way the program does and works it the way the user does: each key
+''' goes to the control as a WM_CHAR message, so the form's KeyPress handlers filter it first,
+''' leaving a field raises its LostFocus, and a click raises Click.
 ''' </summary>
 Module Formular
     Private Const WM_CHAR As Integer = &H102
@@ -25,18 +29,63 @@ Module Formular
         Return f
     End Function
 
+    Private Sub Ausloesen(ByVal Feld As Control, ByVal Methode As String, ByVal Argument As Object)
+        GetType(Control).GetMethod(Methode, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Feld, New Object() {Argument})
+    End Sub
+
     Sub Tippen(ByVal Feld As Control, ByVal Text As String)
-        Dim WndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
         For Each z As Char In Text
-            Dim m As Message = Message.Create(Feld.Handle, WM_CHAR, New IntPtr(AscW(z)), IntPtr.Zero)
-            WndProc.Invoke(Feld, New Object() {m})
+            Ausloesen(Feld, "WndProc", Message.Create(Feld.Handle, WM_CHAR, New IntPtr(AscW(z)), IntPtr.Zero))
+        Next
+    End Sub
+
+    Sub Klicken(ByVal Feld As Control)
+        Ausloesen(Feld, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' Replaces what txtEingabe holds with each text in turn, pressing Enter after each.
+    ''' </summary>
+    Sub Eingeben(ByVal f As BrasaVex, ByVal ParamArray Texte() As String)
+        For Each Text As String In Texte
+            f.txtEingabe.Clear()
+            Tippen(f.txtEingabe, Text & vbCr)
         Next
     End Sub
 
     ''' <summary>
-    ''' Types the text into txtEingabe and presses Enter.
+    ''' Replaces what a field holds with the text and leaves the field.
     ''' </summary>
-    Sub Eingeben(ByVal f As BrasaVex, ByVal Text As String)
-        Tippen(f.txtEingabe, Text & vbCr)
+    Sub Eintragen(ByVal Feld As TextBox, ByVal Text As String)
+        Feld.Clear()
+        Tippen(Feld, Text)
+        Ausloesen(Feld, "OnLostFocus", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' A case whose cooling gives 9.5 to 15.1 h (see AbkuehlungTests), entered in directed mode.
+    ''' </summary>
+    Sub KuehlfallEingeben(ByVal f As BrasaVex)
+        Eingeben(f, "Case 7", "30", "15.12.2026", "10:30", "20", "20", "70", "70", "1", "1")
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next message box with the button of that caption, once it is shown.
+    ''' </summary>
+    Sub Antworten(ByVal Knopf As String)
+        Dim Uhr As New Timer With {.Interval = 200}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each Fenster As Form In Application.OpenForms
+                                     If TypeOf Fenster Is BrasaVex Then Continue For
+                                     For Each c As Control In Fenster.Controls
+                                         If TypeOf c Is Button AndAlso c.Text = Knopf Then
+                                             Uhr.Stop()
+                                             CType(c, Button).PerformClick()
+                                             Exit Sub
+                                         End If
+                                     Next
+                                 Next
+                             End Sub
+        Uhr.Start()
     End Sub
 End Module
