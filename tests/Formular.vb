@@ -59,6 +59,10 @@ Module Formular
     Sub Eintragen(ByVal Feld As TextBox, ByVal Text As String)
         Feld.Clear()
         Tippen(Feld, Text)
+        Verlassen(Feld)
+    End Sub
+
+    Sub Verlassen(ByVal Feld As Control)
         Ausloesen(Feld, "OnLostFocus", EventArgs.Empty)
     End Sub
 
@@ -70,22 +74,28 @@ Module Formular
     End Sub
 
     ''' <summary>
-    ''' Answers the next message box with the button of that caption, once it is shown.
+    ''' Answers the next dialog, once it is shown, with the button of that caption; for a file
+    ''' dialog the file name is typed first.
     ''' </summary>
-    Sub Antworten(ByVal Knopf As String)
+    Sub Antworten(ByVal Knopf As String, Optional ByVal Dateiname As String = Nothing)
         Dim Uhr As New Timer With {.Interval = 200}
         AddHandler Uhr.Tick, Sub()
                                  For Each Fenster As Form In Application.OpenForms
                                      If TypeOf Fenster Is BrasaVex Then Continue For
-                                     For Each c As Control In Fenster.Controls
-                                         If TypeOf c Is Button AndAlso c.Text = Knopf Then
-                                             Uhr.Stop()
-                                             CType(c, Button).PerformClick()
-                                             Exit Sub
-                                         End If
-                                     Next
+                                     Dim Knoepfe = Alle(Fenster).OfType(Of Button)().Where(Function(b) b.Text = Knopf)
+                                     If Not Knoepfe.Any() Then Continue For
+                                     Uhr.Stop()
+                                     If Dateiname IsNot Nothing Then
+                                         Alle(Fenster).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Dateiname
+                                     End If
+                                     Knoepfe.First().PerformClick()
+                                     Exit Sub
                                  Next
                              End Sub
         Uhr.Start()
     End Sub
+
+    Private Function Alle(ByVal Feld As Control) As IEnumerable(Of Control)
+        Return Feld.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Alle(c)))
+    End Function
 End Module
