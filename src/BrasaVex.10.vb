@@ -473,7 +473,8 @@ Partial Public Class BrasaVex
         ' This pass runs after min and max are in place and rescans the full new length. The
         ' markers xy01 to xy08 and xy38 here belong to vrl2 and are unrelated to the segment
         ' markers read from vrl3.
-        For b = 1 To c
+        b = 1
+        Do While b <= c
             hilf1 = Mid(text1, b, 4)
             If hilf1 = "xy01" Then
                 ' For xy01 to xy07, an empty value prints as " - " so the field shows a dash
@@ -569,7 +570,8 @@ Partial Public Class BrasaVex
                 c = Len(text1)
                 b = b + Len(einsatz) - 1
             End If
-        Next b
+            b = b + 1
+        Loop
 
         ' The assembled string must still be valid RTF for the control to load it. Values from
         ' fields and criteria are inserted into the markup without any change.

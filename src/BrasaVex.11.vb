@@ -14,7 +14,8 @@ Partial Public Class BrasaVex
         Dim lagerD, lagerFall, lagerZ, ziel As String
         'Blattkopf Filiale f³llen
         lager = Len(Anweisung)
-        For n = 1 To lager
+        n = 1
+        Do While n <= lager
             ziel = Mid$(Anweisung, n, 4)
             Select Case ziel
 
@@ -27,7 +28,7 @@ Partial Public Class BrasaVex
                     ' "cd".
                     Anweisung = Strings.Left(Anweisung, n - 1) & lagerFall & Strings.Right(Anweisung, Len(Anweisung) - n - 3)
                     lager = Len(Anweisung)
-                    ' Moves n to the last inserted character so that Next continues right after
+                    ' Moves n to the last inserted character so that the loop continues right after
                     ' the value and never searches the inserted text for markers.
                     n = n + Len(lagerFall) - 1
 
@@ -60,7 +61,8 @@ Partial Public Class BrasaVex
                     n = n + Len(lagerFall) - 1
 
             End Select
-        Next
+            n = n + 1
+        Loop
 
         'Rest
         lager = Len(Anweisung)

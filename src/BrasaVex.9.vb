@@ -18,7 +18,8 @@ Partial Public Class BrasaVex
         rtfDruck.Rtf = My.Resources.vrl1
         Text = rtfDruck.Rtf 'Rtf-File, die aus der Ressource geladen wurde
         l = Len(Text)
-        For ij = 1 To l Step 1
+        ij = 1
+        Do While ij <= l
             ' Markers are matched in the raw RTF markup, so in the template each must stand as
             ' four unbroken characters; one split by formatting codes is not found. Near the end
             ' Mid returns fewer than four characters, which match no marker.
@@ -36,7 +37,7 @@ Partial Public Class BrasaVex
                 ' - 5 - 3 = 12, which are characters 9 to 20.
                 Text = Strings.Left(Text, ij - 1) & ELw & Strings.Right(Text, Len(Text) - ij - 3)
                 l = Len(Text)
-                ' Moves to the last inserted character so that Next resumes just after the
+                ' Moves to the last inserted character so that the loop resumes just after the
                 ' insertion. Entered text is never rescanned, so a field that itself contains a
                 ' marker prints as typed. A marker at 10 replaced by " - " sets ij to 12, and the
                 ' next pass starts at 13.
@@ -320,7 +321,8 @@ Partial Public Class BrasaVex
                 l = Len(Text)
                 ij = ij + Len(ELw) - 1
             End If
-        Next
+            ij = ij + 1
+        Loop
         ' The control gets the text only after every marker is replaced, so what it holds for
         ' printing is the filled page.
         rtfDruck.Rtf = Text

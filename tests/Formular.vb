@@ -81,7 +81,7 @@ Module Formular
         Dim Uhr As New Timer With {.Interval = 200}
         AddHandler Uhr.Tick, Sub()
                                  For Each Fenster As Form In Application.OpenForms
-                                     If TypeOf Fenster Is BrasaVex Then Continue For
+                                     If Not Fenster.Modal Then Continue For
                                      Dim Knoepfe = Alle(Fenster).OfType(Of Button)().Where(Function(b) b.Text = Knopf)
                                      If Not Knoepfe.Any() Then Continue For
                                      Uhr.Stop()

@@ -31,8 +31,12 @@ Namespace RichTextBoxPrintCtrl
 
         Private Sub Dokument_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles Dokument.PrintPage
             Dim Zeichen, Zeilen As Integer
-            e.Graphics.MeasureString(Rest, Me.Font, e.MarginBounds.Size, StringFormat.GenericTypographic, Zeichen, Zeilen)
-            e.Graphics.DrawString(Rest.Substring(0, Zeichen), Me.Font, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
+            ' The margins come in hundredths of an inch; in points the page places and wraps the
+            ' text true to size.
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            Dim Rand As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+            e.Graphics.MeasureString(Rest, Me.Font, Rand.Size, StringFormat.GenericDefault, Zeichen, Zeilen)
+            e.Graphics.DrawString(Rest.Substring(0, Zeichen), Me.Font, Brushes.Black, Rand, StringFormat.GenericDefault)
             Rest = Rest.Substring(Zeichen)
             e.HasMorePages = Zeichen > 0 And Rest.Length > 0
         End Sub
