@@ -352,7 +352,13 @@ Picture1_Click_Exit:
         txtEingabe.Focus()
     End Sub
     Private Sub HelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
-        System.Diagnostics.Process.Start(Pfad & "DeathTime3_help.chm")
+        ' Mono finds xdg-open for a document but does not start it, so there xdg-open is started
+        ' directly, with the path in the system's own form.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            System.Diagnostics.Process.Start("xdg-open", """" & IO.Path.Combine(Application.StartupPath, "DeathTime3_help.chm") & """")
+        Else
+            System.Diagnostics.Process.Start(Pfad & "DeathTime3_help.chm")
+        End If
     End Sub
     Private Sub LivErstellen()
         With livListe1
