@@ -72,7 +72,7 @@ Partial Public Class BrasaVex
             Select Case Mid$(Anweisung, n, 4)
 
                 Case "xy06" ' Notes (Neuansatz4) in ... f³llen
-                    If AnalogTxt.Text <> "" Then lagerFall = rtfNotes.Rtf Else lagerFall = " - "
+                    If rtfNotes.Text <> "" Then lagerFall = rtfNotes.Rtf Else lagerFall = " - "
                     Anweisung = Strings.Left(Anweisung, n - 1) & lagerFall & Strings.Right(Anweisung, Len(Anweisung) - n - 3)
 
             End Select

@@ -41,4 +41,18 @@ Public Class DruckTests
         Assert.Contains("Body found in the cellar.", Seiten(2))
     End Sub
 
+    <Fact>
+    Public Sub NotizenSeiteAuchOhneObereGrenze()
+        Dim f As BrasaVex = Starten()
+        ' Level 0 of the eye gives at least 5 h and no upper limit, so there is no date window.
+        Eingeben(f, "Case 8", "*", "15.12.2026", "10:30", "0")
+        Assert.Equal("5 - xx", f.DezText.Text)
+        Assert.Equal("", f.AnalogTxt.Text)
+        f.rtfNotes.Text = "Body found in the cellar."
+
+        Dim Seite As New RichTextBox With {.Rtf = f.DruckSeite3()}
+
+        Assert.Contains("Notes:" & vbLf & "Body found in the cellar.", Seite.Text)
+    End Sub
+
 End Class
