@@ -355,7 +355,7 @@ Picture1_Click_Exit:
         ' Mono finds xdg-open for a document but does not start it, so there xdg-open is started
         ' directly, with the path in the system's own form.
         If Environment.OSVersion.Platform = PlatformID.Unix Then
-            System.Diagnostics.Process.Start("xdg-open", """" & IO.Path.Combine(Application.StartupPath, "DeathTime3_help.chm") & """")
+            System.Diagnostics.Process.Start("xdg-open", """" & Replace(Pfad, "\", "/") & "DeathTime3_help.chm""")
         Else
             System.Diagnostics.Process.Start(Pfad & "DeathTime3_help.chm")
         End If
