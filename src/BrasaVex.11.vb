@@ -297,6 +297,8 @@ Partial Public Class BrasaVex
             lblFall.ReadOnly = False
             lblDatum.ReadOnly = False
             lblZeit.ReadOnly = False
+            txtAtemp.ReadOnly = False
+            txtTrek.ReadOnly = False
             txtRigorB.ReadOnly = False
             txtRigorM.ReadOnly = False
             txtLivorB.ReadOnly = False
@@ -318,6 +320,8 @@ Partial Public Class BrasaVex
             lblFall.Enabled = True
             lblDatum.Enabled = True
             lblZeit.Enabled = True
+            txtAtemp.Enabled = True
+            txtTrek.Enabled = True
             txtRigorB.Enabled = True
             txtRigorM.Enabled = True
             txtLivorB.Enabled = True
@@ -337,8 +341,6 @@ Partial Public Class BrasaVex
 
             'nur bei Nicht-vorher-Abkuehlung
             If txtTumg1.BackColor <> Color.Khaki Then
-                txtAtemp.ReadOnly = False
-                txtTrek.ReadOnly = False
                 txtTumg1.ReadOnly = False
                 txtTumg2.ReadOnly = False
                 txtGewicht1.ReadOnly = False
@@ -346,8 +348,6 @@ Partial Public Class BrasaVex
                 txtFaktor1.ReadOnly = False
                 txtFaktor2.ReadOnly = False
 
-                txtAtemp.Enabled = True
-                txtTrek.Enabled = True
                 txtTumg1.Enabled = True
                 txtTumg2.Enabled = True
                 txtGewicht1.Enabled = True

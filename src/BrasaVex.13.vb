@@ -484,6 +484,7 @@ Picture1_Click_Exit:
             Call Restart()
             For Each Datei In OeffnenDialog.FileNames
                 FileOpen(2, Datei, OpenMode.Input)
+                Try
                 ' The read order must match prgSpeichern exactly: case name, atemp, trek, date,
                 ' time, min, max, then the version. Three further lines follow (two "V3" and the
                 ' saved Programmstelle), and they are read and discarded. After that come 17×6
@@ -544,7 +545,9 @@ Picture1_Click_Exit:
                     Next
 
                 End While
+                Finally
                 FileClose(2)
+                End Try
             Next
             ' Notes are loaded only for "V3" files. They are taken from the .rtf file with the
             ' same base name, made by replacing the four-character ".dtd" extension.

@@ -922,7 +922,7 @@ Partial Public Class BrasaVex
         '
         Me.lblTropi.AutoSize = True
         Me.lblTropi.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.lblTropi.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        Me.lblTropi.Cursor = System.Windows.Forms.Cursors.Help
         Me.lblTropi.Font = New System.Drawing.Font("Arial Narrow", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblTropi.Location = New System.Drawing.Point(54, 433)
         Me.lblTropi.MaximumSize = New System.Drawing.Size(0, 22)

@@ -50,6 +50,7 @@ Partial Public Class BrasaVex
                 If Microsoft.VisualBasic.Right(Pfad, 1) <> "\" Then
                     Pfad = Pfad & "\"
                 End If
+                HelpProvider1.HelpNamespace = Pfad & "DeathTime3_help.chm"
                 SchalterPfad = 1
         End Select
 
@@ -259,6 +260,7 @@ Partial Public Class BrasaVex
         For i = 1 To Len(Text)
             If Mid(Text, i, 1) = " " Then
                 Text = Microsoft.VisualBasic.Left(Text, i - 1) + Microsoft.VisualBasic.Right(Text, Len(Text) - i)
+                i = i - 1
             End If
         Next
         LeerWeg = Text
@@ -387,7 +389,7 @@ Nochmal:
             fr = fr / lr
 
             f8 = f8 + fr
-            If fr = 0.05 Then lr = 2
+            If fr = 0.05F Then lr = 2
             ' Stops once the step drops below 0.0005, leaving cc1 as the first grid point at or
             ' below trek.
             If fr < 0.0005 Then GoTo spr

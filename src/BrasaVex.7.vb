@@ -347,11 +347,12 @@ Partial Public Class BrasaVex
 
             Case 3 'Zeit der Untersuchung festhalten
 
-                txtEingabe.Text = E03Zeit(Eingabe) 'Eingabe kontrollieren
-                ' When row 17 is already marked "*", the time is stored and the flow goes straight
-                ' to Verteiler and AnzEmpfehlung without asking for ambient temperature.
+                Eingabe = E03Zeit(Eingabe) 'Eingabe kontrollieren
+                txtEingabe.Text = Eingabe
+                ' When row 17 is already marked "*", a valid time is stored and the flow goes
+                ' straight to Verteiler and AnzEmpfehlung without asking for ambient temperature.
                 ' Programmstelle is not set in this branch.
-                If kriterium(17, 1) = "*" Then
+                If kriterium(17, 1) = "*" And Eingabe <> "" Then
                     lblZeit.Text = Eingabe
                     uhrzeit = Eingabe
                     Verteiler()

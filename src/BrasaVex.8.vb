@@ -80,7 +80,7 @@ Partial Public Class BrasaVex
                     a = 0
                 End If
             Case 8
-                If txtLivorB.Text <> "N" And txtLivorU.Text = "" Then
+                If txtLivorB.Text <> "N" And txtLivorU.Text = "" And txtLivorV.Text <> "Y" Then
                     Programmstelle = 25
                     a = 0
                     Exit Sub

@@ -35,7 +35,9 @@ Public Class AbkuehlungTests
         Dim f As BrasaVex = Starten()
         Eingeben(f, "Case 8", "*")
         Assert.Equal("Date of investigation (dd.mm.year)", f.lblEmpfehlung.Text)
-        Eingeben(f, "15.12.2026", "10:30")
+        Eingeben(f, "15.12.2026", "25:00")
+        Assert.Equal(3, f.Programmstelle)
+        Eingeben(f, "10:30")
 
         Assert.Equal(16, f.Programmstelle)
         Assert.Equal("Electrical excitability eye (0-6 / * )", f.lblEmpfehlung.Text)
@@ -44,9 +46,13 @@ Public Class AbkuehlungTests
     End Sub
 
     <Fact>
-    Public Sub UmgebungUeberRektaltemperaturWirdAbgelehnt()
+    Public Sub UngueltigeZeitUndUmgebungUeberRektaltemperaturWerdenAbgelehnt()
         Dim f As BrasaVex = Starten()
-        Eingeben(f, "Case 7", "30", "15.12.2026", "10:30", "35")
+        Eingeben(f, "Case 7", "30", "15.12.2026", "25:00")
+
+        Assert.Equal(3, f.Programmstelle)
+        Assert.Equal("Hr:Mi:Se", f.lblZeit.Text)
+        Eingeben(f, "10:30", "35")
 
         Assert.Equal(4, f.Programmstelle)
         Assert.Equal("", f.txtTumg1.Text)

@@ -45,4 +45,17 @@ Public Class BearbeitenTests
         Assert.Equal("", f.txtAtropin.Text)
     End Sub
 
+    <Fact>
+    Public Sub NachSternBleibtDieRektaltemperaturBearbeitbar()
+        Dim f As BrasaVex = Starten()
+        Eingeben(f, "Case 8", "*", "15.12.2026", "10:30")
+        f.comSichern.PerformClick()
+
+        ' Pre-cooling locks ambient, weight and factor only; a rectal value unlocks them again.
+        Assert.True(f.txtAtemp.Enabled)
+        Eintragen(f.txtTrek, "30")
+        Assert.True(f.txtTumg1.Enabled)
+        Assert.NotEqual(Color.Khaki, f.txtTumg1.BackColor)
+    End Sub
+
 End Class
