@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' Windows Forms under Mono draws through libgdiplus, which takes one form at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 

@@ -1,9 +1,6 @@
 ' Stand-in for the rich-text print control behind the form's rtfDruck, which no package registry
 ' serves: a RichTextBox that prints what it holds through its own PrintDocument, page by page, in
 ' the control's font. Only the members the form calls are here.
-Imports System.Drawing
-Imports System.Drawing.Printing
-Imports System.Windows.Forms
 
 Namespace RichTextBoxPrintCtrl
     Public Class RichTextBoxPrintCtrl
