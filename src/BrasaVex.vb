@@ -99,6 +99,8 @@ Partial Public Class BrasaVex
     Friend WithEvents txtLivorM As System.Windows.Forms.TextBox
     Friend WithEvents txtLivorD As System.Windows.Forms.TextBox
 
+#Region "Felder"
+
     ''' <summary>
     ''' Public fields can be read and written by any code holding this form instance, with no
     ''' validation on assignment.
@@ -144,5 +146,7 @@ Partial Public Class BrasaVex
     ''' It is Nothing until code assigns it.
     ''' </summary>
     Private livListe As ListView
+
+#End Region
 
 End Class

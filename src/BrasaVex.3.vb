@@ -1,8 +1,0 @@
-Partial Public Class BrasaVex
-    Inherits System.Windows.Forms.Form
-
-#Region "Felder"
-
-#End Region
-
-End Class
