@@ -3,7 +3,7 @@ Partial Public Class BrasaVex
 
     Private Sub DruckSeite2()
         Dim b, c, d, e As Integer
-        Dim hilf1, vrl, text1, einsatz As String
+        Dim marke, vrl, text1, einsatz As String
         ' Indexes 0 to 37 match the segments opened by xy00 through xy37; xy38 only closes the
         ' last segment. A segment whose closing marker is missing stays Nothing, which
         ' concatenates as an empty string when text2 is built.
@@ -18,8 +18,8 @@ Partial Public Class BrasaVex
         ' change inside a marker splits it with control words, and that segment is then not found.
         e = Len(vrl)
         For b = 1 To e
-            hilf1 = Mid(vrl, b, 4)
-            If hilf1 = "xy00" Then
+            marke = Mid(vrl, b, 4)
+            If marke = "xy00" Then
                 ' This search has no exit, so a segment ends at the last occurrence of the next
                 ' marker. Each marker should therefore appear only once in vrl3. The search starts
                 ' at b, so a closing marker placed before its opening marker is never used.
@@ -32,223 +32,223 @@ Partial Public Class BrasaVex
                         farray(0) = "    " & Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy01" Then
+            ElseIf marke = "xy01" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy02" Then
                         farray(1) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy02" Then
+            ElseIf marke = "xy02" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy03" Then
                         farray(2) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy03" Then
+            ElseIf marke = "xy03" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy04" Then
                         farray(3) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy04" Then
+            ElseIf marke = "xy04" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy05" Then
                         farray(4) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy05" Then
+            ElseIf marke = "xy05" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy06" Then
                         farray(5) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy06" Then
+            ElseIf marke = "xy06" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy07" Then
                         farray(6) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy07" Then
+            ElseIf marke = "xy07" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy08" Then
                         farray(7) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy08" Then
+            ElseIf marke = "xy08" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy09" Then
                         farray(8) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy09" Then
+            ElseIf marke = "xy09" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy10" Then
                         farray(9) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy10" Then
+            ElseIf marke = "xy10" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy11" Then
                         farray(10) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy11" Then
+            ElseIf marke = "xy11" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy12" Then
                         farray(11) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy12" Then
+            ElseIf marke = "xy12" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy13" Then
                         farray(12) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy13" Then
+            ElseIf marke = "xy13" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy14" Then
                         farray(13) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy14" Then
+            ElseIf marke = "xy14" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy15" Then
                         farray(14) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy15" Then
+            ElseIf marke = "xy15" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy16" Then
                         farray(15) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy16" Then
+            ElseIf marke = "xy16" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy17" Then
                         farray(16) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy17" Then
+            ElseIf marke = "xy17" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy18" Then
                         farray(17) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy18" Then
+            ElseIf marke = "xy18" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy19" Then
                         farray(18) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy19" Then
+            ElseIf marke = "xy19" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy20" Then
                         farray(19) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy20" Then
+            ElseIf marke = "xy20" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy21" Then
                         farray(20) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy21" Then
+            ElseIf marke = "xy21" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy22" Then
                         farray(21) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy22" Then
+            ElseIf marke = "xy22" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy23" Then
                         farray(22) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy23" Then
+            ElseIf marke = "xy23" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy24" Then
                         farray(23) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy24" Then
+            ElseIf marke = "xy24" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy25" Then
                         farray(24) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy25" Then
+            ElseIf marke = "xy25" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy26" Then
                         farray(25) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy26" Then
+            ElseIf marke = "xy26" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy27" Then
                         farray(26) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy27" Then
+            ElseIf marke = "xy27" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy28" Then
                         farray(27) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy28" Then
+            ElseIf marke = "xy28" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy29" Then
                         farray(28) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy29" Then
+            ElseIf marke = "xy29" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy30" Then
                         farray(29) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy30" Then
+            ElseIf marke = "xy30" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy31" Then
                         farray(30) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy31" Then
+            ElseIf marke = "xy31" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy32" Then
                         farray(31) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy32" Then
+            ElseIf marke = "xy32" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy33" Then
                         farray(32) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy33" Then
+            ElseIf marke = "xy33" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy34" Then
                         farray(33) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy34" Then
+            ElseIf marke = "xy34" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy35" Then
                         farray(34) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy35" Then
+            ElseIf marke = "xy35" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy36" Then
                         farray(35) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy36" Then
+            ElseIf marke = "xy36" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy37" Then
                         farray(36) = Mid(vrl, b + 4, d - b - 4)
                     End If
                 Next
-            ElseIf hilf1 = "xy37" Then
+            ElseIf marke = "xy37" Then
                 For d = b To e
                     If Mid(vrl, d, 4) = "xy38" Then
                         farray(37) = Mid(vrl, b + 4, d - b - 4)
@@ -442,10 +442,10 @@ Partial Public Class BrasaVex
         c = Len(text1)
 
         For b = 1 To c
-            hilf1 = Mid(text1, b, 4)
+            marke = Mid(text1, b, 4)
             ' This first pass only replaces xy39 with min and xy40 with max. The other markers are
             ' filled by the later pass over the same text.
-            If hilf1 = "xy39" Then
+            If marke = "xy39" Then
                 einsatz = min
                 ' Left keeps the b - 1 characters before the marker and Right keeps the Len - b -
                 ' 3 characters after it, dropping the four marker characters. Example: length 100
@@ -457,7 +457,7 @@ Partial Public Class BrasaVex
                 ' position 10 sets b to 14, and scanning continues at 15. With an empty value, b
                 ' steps back one, and the character that followed the marker is checked next.
                 b = b + Len(einsatz) - 1
-            ElseIf hilf1 = "xy40" Then
+            ElseIf marke = "xy40" Then
                 einsatz = max
                 text1 = Microsoft.VisualBasic.Left(text1, b - 1) & einsatz & Microsoft.VisualBasic.Right(text1, Len(text1) - b - 3)
                 c = Len(text1)
@@ -475,8 +475,8 @@ Partial Public Class BrasaVex
         ' markers read from vrl3.
         b = 1
         Do While b <= c
-            hilf1 = Mid(text1, b, 4)
-            If hilf1 = "xy01" Then
+            marke = Mid(text1, b, 4)
+            If marke = "xy01" Then
                 ' For xy01 to xy07, an empty value prints as " - " so the field shows a dash
                 ' rather than nothing.
                 If liznem <> "" Then
@@ -487,7 +487,7 @@ Partial Public Class BrasaVex
                 text1 = Microsoft.VisualBasic.Left(text1, b - 1) & einsatz & Microsoft.VisualBasic.Right(text1, Len(text1) - b - 3)
                 c = Len(text1)
                 b = b + Len(einsatz) - 1
-            ElseIf hilf1 = "xy02" Then
+            ElseIf marke = "xy02" Then
                 If fall <> "" Then
                     einsatz = fall
                 Else
@@ -496,7 +496,7 @@ Partial Public Class BrasaVex
                 text1 = Microsoft.VisualBasic.Left(text1, b - 1) & einsatz & Microsoft.VisualBasic.Right(text1, Len(text1) - b - 3)
                 c = Len(text1)
                 b = b + Len(einsatz) - 1
-            ElseIf hilf1 = "xy03" Then
+            ElseIf marke = "xy03" Then
                 Dim datu As String
                 Dim zeiti As String
                 If lblDatum.Text <> "" Then
@@ -515,7 +515,7 @@ Partial Public Class BrasaVex
                 text1 = Microsoft.VisualBasic.Left(text1, b - 1) & einsatz & Microsoft.VisualBasic.Right(text1, Len(text1) - b - 3)
                 c = Len(text1)
                 b = b + Len(einsatz) - 1
-            ElseIf hilf1 = "xy04" Then
+            ElseIf marke = "xy04" Then
                 If DezText.Text <> "" Then
                     einsatz = DezText.Text
                 Else
@@ -524,7 +524,7 @@ Partial Public Class BrasaVex
                 text1 = Microsoft.VisualBasic.Left(text1, b - 1) & einsatz & Microsoft.VisualBasic.Right(text1, Len(text1) - b - 3)
                 c = Len(text1)
                 b = b + Len(einsatz) - 1
-            ElseIf hilf1 = "xy05" Then
+            ElseIf marke = "xy05" Then
                 If AnalogTxt.Text <> "" Then
                     einsatz = AnalogTxt.Text
                 Else
@@ -533,7 +533,7 @@ Partial Public Class BrasaVex
                 text1 = Microsoft.VisualBasic.Left(text1, b - 1) & einsatz & Microsoft.VisualBasic.Right(text1, Len(text1) - b - 3)
                 c = Len(text1)
                 b = b + Len(einsatz) - 1
-            ElseIf hilf1 = "xy06" Then
+            ElseIf marke = "xy06" Then
                 If kriterium(17, 2) <> "" Then
                     einsatz = kriterium(17, 2)
                 Else
@@ -542,7 +542,7 @@ Partial Public Class BrasaVex
                 text1 = Microsoft.VisualBasic.Left(text1, b - 1) & einsatz & Microsoft.VisualBasic.Right(text1, Len(text1) - b - 3)
                 c = Len(text1)
                 b = b + Len(einsatz) - 1
-            ElseIf hilf1 = "xy07" Then
+            ElseIf marke = "xy07" Then
                 If kriterium(17, 3) <> "" Then
                     einsatz = kriterium(17, 3)
                 Else
@@ -551,7 +551,7 @@ Partial Public Class BrasaVex
                 text1 = Microsoft.VisualBasic.Left(text1, b - 1) & einsatz & Microsoft.VisualBasic.Right(text1, Len(text1) - b - 3)
                 c = Len(text1)
                 b = b + Len(einsatz) - 1
-            ElseIf hilf1 = "xy08" Then
+            ElseIf marke = "xy08" Then
                 ' A "~" in kriterium(17, 1) replaces the marker with the fixed sentence; any other
                 ' value puts six spaces in its place.
                 If kriterium(17, 1) = "~" Then
@@ -562,7 +562,7 @@ Partial Public Class BrasaVex
                 text1 = Microsoft.VisualBasic.Left(text1, b - 1) & einsatz & Microsoft.VisualBasic.Right(text1, Len(text1) - b - 3)
                 c = Len(text1)
                 b = b + Len(einsatz) - 1
-            ElseIf hilf1 = "xy38" Then
+            ElseIf marke = "xy38" Then
                 ' text2 is made of fragments cut from the RTF markup of vrl3. It is pasted into
                 ' the markup of vrl2 as it is, so the fragments bring their own formatting codes.
                 einsatz = text2

@@ -10,70 +10,70 @@ Partial Public Class BrasaVex
         'Anweisungstext bereitstellen und alle ZValue holen
         rtfDruck.Rtf = My.Resources.vrl4
         Dim Anweisung As String = rtfDruck.Rtf 'Text-Anweisungsdatei
-        Dim i, lager, n As Integer
-        Dim lagerD, lagerFall, lagerZ, ziel As String
+        Dim i, Laenge, n As Integer
+        Dim lagerD, Einsatz, lagerZ, ziel As String
         'Blattkopf Filiale f³llen
-        lager = Len(Anweisung)
+        Laenge = Len(Anweisung)
         n = 1
-        Do While n <= lager
+        Do While n <= Laenge
             ziel = Mid$(Anweisung, n, 4)
             Select Case ziel
 
                 Case "xy01" ' Zimmer in Filiale f³llen
                     ' An empty value is printed as " - " so the marker never leaves a gap in the
                     ' report.
-                    If liznem <> "" Then lagerFall = liznem Else lagerFall = " - "
+                    If liznem <> "" Then Einsatz = liznem Else Einsatz = " - "
                     ' Cuts out the four marker characters and puts the value in their place; for
                     ' "abxy01cd" with n = 3 this keeps Left 2 = "ab" and Right 8 - 3 - 3 = 2 =
                     ' "cd".
-                    Anweisung = Strings.Left(Anweisung, n - 1) & lagerFall & Strings.Right(Anweisung, Len(Anweisung) - n - 3)
-                    lager = Len(Anweisung)
+                    Anweisung = Strings.Left(Anweisung, n - 1) & Einsatz & Strings.Right(Anweisung, Len(Anweisung) - n - 3)
+                    Laenge = Len(Anweisung)
                     ' Moves n to the last inserted character so that the loop continues right after
                     ' the value and never searches the inserted text for markers.
-                    n = n + Len(lagerFall) - 1
+                    n = n + Len(Einsatz) - 1
 
                 Case "xy02" ' Fall-Nummer in Fall f³llen
-                    If fall <> "" Then lagerFall = fall Else lagerFall = " - "
-                    Anweisung = Strings.Left(Anweisung, n - 1) & lagerFall & Strings.Right(Anweisung, Len(Anweisung) - n - 3)
-                    lager = Len(Anweisung)
-                    n = n + Len(lagerFall) - 1
+                    If fall <> "" Then Einsatz = fall Else Einsatz = " - "
+                    Anweisung = Strings.Left(Anweisung, n - 1) & Einsatz & Strings.Right(Anweisung, Len(Anweisung) - n - 3)
+                    Laenge = Len(Anweisung)
+                    n = n + Len(Einsatz) - 1
 
                 Case "xy03" '	Datum und Zeit in Datum-Zeit-Feld f³llen
                     If lblDatum.Text <> "" Then lagerD = lblDatum.Text Else lagerD = " - "
                     If lblZeit.Text <> "" Then lagerZ = lblZeit.Text Else lagerZ = " - "
                     ' Date and time share one marker, separated by a semicolon and three spaces;
                     ' an empty field prints " - " in its place.
-                    lagerFall = lagerD & ";   " & lagerZ
-                    Anweisung = Strings.Left(Anweisung, n - 1) & lagerFall & Strings.Right(Anweisung, Len(Anweisung) - n - 3)
-                    lager = Len(Anweisung)
-                    n = n + Len(lagerFall) - 1
+                    Einsatz = lagerD & ";   " & lagerZ
+                    Anweisung = Strings.Left(Anweisung, n - 1) & Einsatz & Strings.Right(Anweisung, Len(Anweisung) - n - 3)
+                    Laenge = Len(Anweisung)
+                    n = n + Len(Einsatz) - 1
 
                 Case "xy04" ' Dezimalzeit in directedTxt f³llen
-                    If DezText.Text <> "" Then lagerFall = DezText.Text Else lagerFall = " - "
-                    Anweisung = Strings.Left(Anweisung, n - 1) & lagerFall & Strings.Right(Anweisung, Len(Anweisung) - n - 3)
-                    lager = Len(Anweisung)
-                    n = n + Len(lagerFall) - 1
+                    If DezText.Text <> "" Then Einsatz = DezText.Text Else Einsatz = " - "
+                    Anweisung = Strings.Left(Anweisung, n - 1) & Einsatz & Strings.Right(Anweisung, Len(Anweisung) - n - 3)
+                    Laenge = Len(Anweisung)
+                    n = n + Len(Einsatz) - 1
 
                 Case "xy05" ' Todeszeitindikator in empfTrotzem-Feld f³llen
-                    If AnalogTxt.Text <> "" Then lagerFall = AnalogTxt.Text Else lagerFall = " - "
-                    Anweisung = Strings.Left(Anweisung, n - 1) & lagerFall & Strings.Right(Anweisung, Len(Anweisung) - n - 3)
-                    lager = Len(Anweisung)
-                    n = n + Len(lagerFall) - 1
+                    If AnalogTxt.Text <> "" Then Einsatz = AnalogTxt.Text Else Einsatz = " - "
+                    Anweisung = Strings.Left(Anweisung, n - 1) & Einsatz & Strings.Right(Anweisung, Len(Anweisung) - n - 3)
+                    Laenge = Len(Anweisung)
+                    n = n + Len(Einsatz) - 1
 
             End Select
             n = n + 1
         Loop
 
         'Rest
-        lager = Len(Anweisung)
+        Laenge = Len(Anweisung)
         ' This pass runs only after every xy01 to xy05 marker is replaced, so the inserted notes
         ' RTF is never searched for those markers.
-        For n = 1 To lager
+        For n = 1 To Laenge
             Select Case Mid$(Anweisung, n, 4)
 
                 Case "xy06" ' Notes (Neuansatz4) in ... f³llen
-                    If rtfNotes.Text <> "" Then lagerFall = rtfNotes.Rtf Else lagerFall = " - "
-                    Anweisung = Strings.Left(Anweisung, n - 1) & lagerFall & Strings.Right(Anweisung, Len(Anweisung) - n - 3)
+                    If rtfNotes.Text <> "" Then Einsatz = rtfNotes.Rtf Else Einsatz = " - "
+                    Anweisung = Strings.Left(Anweisung, n - 1) & Einsatz & Strings.Right(Anweisung, Len(Anweisung) - n - 3)
 
             End Select
             DruckSeite3 = Anweisung
@@ -97,11 +97,11 @@ Partial Public Class BrasaVex
             DruckSeite2()
             rtfDruck.SelPrint()
             If rtfNotes.Text <> "" Then  ' Todeszeitindikator
-                Dim Antwort As String = DruckSeite3()
+                Dim Seite3 As String = DruckSeite3()
                 ' DruckSeite3 leaves rtfDruck holding the bare template and fills only a string
                 ' copy, so the filled text must be loaded back here or the markers would print
                 ' unreplaced.
-                rtfDruck.Rtf = Antwort
+                rtfDruck.Rtf = Seite3
                 rtfDruck.SelPrint()
             End If
         End If

@@ -471,14 +471,14 @@ Picture1_Click_Exit:
     Private Sub LoadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadToolStripMenuItem.Click
 
         Dim index, lauf As Integer
-        Dim Datei, file4, msg As String
+        Dim Datei, Notizdatei, msg As String
         Dim eingabe As String
         Dim OeffnenDialog As OpenFileDialog = New OpenFileDialog()
         OeffnenDialog.Multiselect = False
         OeffnenDialog.InitialDirectory = Pfad & "data\"
         OeffnenDialog.Filter = "DeathTime-files (*.dtd)|*.dtd"
         OeffnenDialog.Title = "open file"
-        file4 = ""
+        Notizdatei = ""
         If OeffnenDialog.ShowDialog() = DialogResult.OK Then
             'vor laden immer Restart
             Call Restart()
@@ -517,7 +517,7 @@ Picture1_Click_Exit:
                     msg = LineInput(2)
                     msg = LineInput(2)
                     If Version = "V3" Then
-                        file4 = Datei
+                        Notizdatei = Datei
                     End If
 
                     For index = 1 To 17
@@ -552,8 +552,8 @@ Picture1_Click_Exit:
             ' Notes are loaded only for "V3" files. They are taken from the .rtf file with the
             ' same base name, made by replacing the four-character ".dtd" extension.
             If Version = "V3" Then
-                file4 = Microsoft.VisualBasic.Left(file4, Len(file4) - 4) & ".rtf"
-                rtfNotes.LoadFile(file4)
+                Notizdatei = Microsoft.VisualBasic.Left(Notizdatei, Len(Notizdatei) - 4) & ".rtf"
+                rtfNotes.LoadFile(Notizdatei)
             End If
             Picture1.Visible = False
             ' The saved Programmstelle is not used. A loaded case always resumes at step 26.
@@ -580,18 +580,18 @@ Picture1_Click_Exit:
             End If
         End If
 
-        Dim OpenFileDialog As SaveFileDialog = New SaveFileDialog()
-        OpenFileDialog.InitialDirectory = Pfad & "data\"
-        OpenFileDialog.Filter = "Pachy-Dateien (*.dtd)|*.dtd"
-        OpenFileDialog.Title = "Save case"
-        OpenFileDialog.FileName = fallsave
-        OpenFileDialog.CheckFileExists = False
+        Dim SpeichernDialog As SaveFileDialog = New SaveFileDialog()
+        SpeichernDialog.InitialDirectory = Pfad & "data\"
+        SpeichernDialog.Filter = "Pachy-Dateien (*.dtd)|*.dtd"
+        SpeichernDialog.Title = "Save case"
+        SpeichernDialog.FileName = fallsave
+        SpeichernDialog.CheckFileExists = False
 
-        If OpenFileDialog.ShowDialog() = DialogResult.OK Then
+        If SpeichernDialog.ShowDialog() = DialogResult.OK Then
 
             ' Only the bare name is kept, without folder or extension, so the next save proposes
             ' it again. For example, "C:\data\case7.dtd" becomes "case7".
-            fallsave = OpenFileDialog.FileName
+            fallsave = SpeichernDialog.FileName
             For lauf = 1 To Len(fallsave)
                 If Mid(fallsave, lauf, 1) = "\" Then Zeichen = lauf
             Next
@@ -600,7 +600,7 @@ Picture1_Click_Exit:
                 If Mid(fallsave, lauf, 1) = "." Then Zeichen = lauf
             Next
             fallsave = Microsoft.VisualBasic.Left(fallsave, Zeichen - 1)
-            For Each datei In OpenFileDialog.FileNames
+            For Each datei In SpeichernDialog.FileNames
                 FileOpen(1, datei, OpenMode.Output)
                 ' This line order is what LoadToolStripMenuItem_Click reads back. Any field added
                 ' here must be added at the same position there.

@@ -202,18 +202,18 @@ Partial Public Class BrasaVex
 
     End Sub
     '______________________________________________________________________________
-    Function rund1(ByVal ccc) As Single
+    Function rund1(ByVal Wert) As Single
         Dim p, q As Single
         ' Math.Round rounds halves to even. Example: 1.25 gives 12.5, which rounds to 12, giving
         ' 1.2.
-        p = CSng(ccc * 10)
+        p = CSng(Wert * 10)
         q = Math.Round(p)
         rund1 = q / 10
     End Function
 
-    Function rund2(ByVal ccc)
+    Function rund2(ByVal Wert)
         Dim p, q As Single
-        p = CSng(ccc * 100)
+        p = CSng(Wert * 100)
         q = Math.Round(p)
         rund2 = q / 100
     End Function
@@ -266,7 +266,7 @@ Partial Public Class BrasaVex
         LeerWeg = Text
     End Function
     '___________________________________________________________________________________
-    Function Zahlenausgabe21(ByVal aaa) As String
+    Function Zahlenausgabe21(ByVal Wert) As String
 
         Dim aabs, a10, a10i, a10p As Single
         Dim c, d As String
@@ -275,7 +275,7 @@ Partial Public Class BrasaVex
 
         ' The sign is handled separately and the digits are formed from the absolute value.
         ' Example: 12 gives " 12.0" and -5 gives "-  5.0".
-        aabs = Math.Abs(aaa)
+        aabs = Math.Abs(Wert)
         a10 = aabs * 10
         a10i = Int(aabs) * 10
         a10p = a10 - a10i
@@ -294,7 +294,7 @@ Partial Public Class BrasaVex
                 c = Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Str(Fix(aabs)), 2)
         End Select
 
-        If aaa < 0 Then
+        If Wert < 0 Then
             c = "-" & c
         Else
             c = " " & c
@@ -548,16 +548,16 @@ spr:
     '########################################################################################################################################
     Sub MinMaxAnz()
         Dim n As Integer
-        Dim ccc As Single
-        Dim xxx As String
+        Dim Abstand As Single
+        Dim Zelle As String
 
         min = 0
         max = 555
 
         For n = 1 To 17
 
-            xxx = kriterium(n, 2)
-            If xxx = "" Then
+            Zelle = kriterium(n, 2)
+            If Zelle = "" Then
             Else
                 ' min becomes the largest lower bound and max the smallest upper bound among rows
                 ' 1 to 17. Empty cells are skipped.
@@ -565,8 +565,8 @@ spr:
             End If
 
 
-            xxx = kriterium(n, 3)
-            If xxx = "" Then
+            Zelle = kriterium(n, 3)
+            If Zelle = "" Then
             Else
 
                 If rund1(Val(kriterium(n, 3))) <= max Then max = rund1(Val(kriterium(n, 3)))
@@ -577,15 +577,15 @@ spr:
         'Bemerkung Min-Werte
         For n = 1 To 17
 
-            xxx = kriterium(n, 2)
-            If xxx = "" Then
+            Zelle = kriterium(n, 2)
+            If Zelle = "" Then
                 kriterium(n, 5) = ""
 
             Else
                 '      kriterium(n, 2) ist der Wert aus dem mit anderen Kriterien zu vergleichen ist
-                ccc = rund1(rund1(Val(kriterium(n, 2))) - rund1(min))
+                Abstand = rund1(rund1(Val(kriterium(n, 2))) - rund1(min))
 
-                Select Case ccc
+                Select Case Abstand
 
                     Case Is = 0
                         kriterium(n, 5) = "Min"
@@ -598,14 +598,14 @@ spr:
                 End Select
             End If
             'Bemerkung Max-Werte
-            xxx = kriterium(n, 3)
-            If xxx = "" Then
+            Zelle = kriterium(n, 3)
+            If Zelle = "" Then
                 kriterium(n, 6) = ""
 
             Else
-                ccc = rund1(rund1(Val(kriterium(n, 3))) - rund1(max))
+                Abstand = rund1(rund1(Val(kriterium(n, 3))) - rund1(max))
 
-                Select Case ccc
+                Select Case Abstand
 
 
                     Case Is = 0

@@ -1,6 +1,6 @@
 Partial Public Class BrasaVex
     Inherits System.Windows.Forms.Form
-    Dim a As Byte
+    Dim Detailfrage As Byte
 
 #Region "Programmstellen"
 
@@ -16,79 +16,79 @@ Partial Public Class BrasaVex
 
 #Region "Chronologischer Ablauf der Einschätzung"
 
-        ' The variable a holds a pending detail question. When a basic observation (RigorB or
-        ' LivorB) is still empty, the branches below ask for it first and set a. The next call
-        ' resumes here with the detail, unless the basic answer was "N". Every case clears a
-        ' except 7, which chains to 8.
-        Select Case a
+        ' Detailfrage holds a pending detail question. When a basic observation (RigorB or
+        ' LivorB) is still empty, the branches below ask for it first and set Detailfrage. The
+        ' next call resumes here with the detail, unless the basic answer was "N". Every case
+        ' clears Detailfrage except 7, which chains to 8.
+        Select Case Detailfrage
             Case 1
                 If txtRigorB.Text <> "N" And txtRigorM.Text = "" Then
                     Programmstelle = 11
-                    a = 0
+                    Detailfrage = 0
                     Exit Sub
                 Else
-                    a = 0
+                    Detailfrage = 0
                 End If
             Case 2
                 If txtLivorB.Text <> "N" And txtLivorD.Text = "" Then
                     Programmstelle = 13
-                    a = 0
+                    Detailfrage = 0
                     Exit Sub
                 Else
-                    a = 0
+                    Detailfrage = 0
                 End If
             Case 3
                 If txtLivorB.Text <> "N" And txtLivorM.Text = "" Then
                     Programmstelle = 14
-                    a = 0
+                    Detailfrage = 0
                     Exit Sub
                 Else
-                    a = 0
+                    Detailfrage = 0
                 End If
             Case 4
                 If txtLivorB.Text <> "N" And txtLivorK.Text = "" Then
                     Programmstelle = 15
-                    a = 0
+                    Detailfrage = 0
                     Exit Sub
                 Else
-                    a = 0
+                    Detailfrage = 0
                 End If
             Case 5
                 If txtLivorB.Text <> "N" And txtLivorV.Text = "" Then
                     Programmstelle = 23
-                    a = 0
+                    Detailfrage = 0
                     Exit Sub
                 Else
-                    a = 0
+                    Detailfrage = 0
                 End If
             Case 6
                 If txtRigorB.Text <> "N" And txtRigorW.Text = "" Then
                     Programmstelle = 24
-                    a = 0
+                    Detailfrage = 0
                     Exit Sub
                 Else
-                    a = 0
+                    Detailfrage = 0
                 End If
             Case 7
-                ' Case 7 needs both LivorV and LivorU. LivorV is asked first, and a = 8 keeps
+                ' Case 7 needs both LivorV and LivorU. LivorV is asked first, and Detailfrage = 8 keeps
                 ' LivorU pending.
                 If txtLivorB.Text <> "N" And txtLivorU.Text = "" And txtLivorV.Text = "" Then
                     Programmstelle = 23
-                    a = 8
+                    Detailfrage = 8
                     Exit Sub
                 Else
-                    a = 0
+                    Detailfrage = 0
                 End If
             Case 8
                 If txtLivorB.Text <> "N" And txtLivorU.Text = "" And txtLivorV.Text <> "Y" Then
                     Programmstelle = 25
-                    a = 0
+                    Detailfrage = 0
                     Exit Sub
                 Else
-                    a = 0
+                    Detailfrage = 0
                 End If
             Case Else
-                a = 0
+                Detailfrage = 0
         End Select
 
 #End Region
@@ -106,7 +106,7 @@ Partial Public Class BrasaVex
             Programmstelle = 10
         ElseIf (min <= 2 And max >= 2 And txtRigorM.Text = "" And txtRigorB.Text <> "N") Or (max >= 20 And min <= 20 And txtRigorM.Text = "" And txtRigorB.Text <> "N") Then 'Verknüpfung Grundmuster & Plausibilitätsbereich Rigor mortis=0
             If txtRigorB.Text = "" Then
-                a = 1
+                Detailfrage = 1
                 Programmstelle = 10
             Else
                 Programmstelle = 11
@@ -116,21 +116,21 @@ Partial Public Class BrasaVex
             Programmstelle = 12
         ElseIf (min <= 1 And max >= 1 And txtLivorD.Text = "" And txtLivorB.Text <> "N") Or (max >= 20 And min <= 20 And txtLivorD.Text = "" And txtLivorB.Text <> "N") Then 'Verknüpfung Grundmuster & Plausibilitätsbereich DELD=0
             If txtLivorB.Text = "" Then
-                a = 2
+                Detailfrage = 2
                 Programmstelle = 12
             Else
                 Programmstelle = 13
             End If
         ElseIf (min <= 3 And max >= 3 And txtLivorM.Text = "" And txtLivorB.Text <> "N") Or (max >= 16 And min <= 16 And txtLivorM.Text = "" And txtLivorB.Text <> "N") Then 'Verknüpfung Grundmuster & Plausibilitätsbereich Verschiebbarkeit=0
             If txtLivorB.Text = "" Then
-                a = 3
+                Detailfrage = 3
                 Programmstelle = 12
             Else
                 Programmstelle = 14
             End If
         ElseIf (min <= 1 And max >= 1 And txtLivorK.Text = "" And txtLivorB.Text <> "N") Or (max >= 4 And min <= 4 And txtLivorK.Text = "" And txtLivorB.Text <> "N") Then   'Verknüpfung Grundmuster & Plausibilitätsbereich Kongruenz=0
             If txtLivorB.Text = "" Then
-                a = 4
+                Detailfrage = 4
                 Programmstelle = 12
             Else
                 Programmstelle = 15
@@ -149,24 +149,24 @@ Partial Public Class BrasaVex
 
         ElseIf (min <= 2 And max >= 2 And txtRigorW.Text = "" And txtRigorB.Text <> "N") Or (max >= 9.5 And min <= 9.5 And txtRigorW.Text = "" And txtRigorB.Text <> "N") Then 'Verknüpfung Grundmuster & Plausibilitätsbereich Rigor mortis=0
             If txtRigorB.Text = "" Then
-                a = 6
+                Detailfrage = 6
                 Programmstelle = 10
             Else
                 Programmstelle = 24
             End If
         ElseIf (min <= 2 And max >= 2 And txtLivorV.Text = "" And txtLivorB.Text <> "N") Or (max >= 6 And min <= 6 And txtLivorV.Text = "" And txtLivorB.Text <> "N") Then   'Verknüpfung Grundmuster & Plausibilitätsbereich
             If txtLivorB.Text = "" Then
-                a = 5
+                Detailfrage = 5
                 Programmstelle = 12
             Else
                 Programmstelle = 23
             End If
         ElseIf (min <= 4 And max >= 4 And txtLivorU.Text = "" And txtLivorV.Text <> "Y" And txtLivorB.Text <> "N") Or (max >= 24 And min <= 24 And txtLivorU.Text = "" And txtLivorV.Text <> "Y" And txtLivorB.Text <> "N") Then   'Verknüpfung Grundmuster & Plausibilitätsbereich Blässen=0
             If txtLivorB.Text = "" Then
-                a = 7
+                Detailfrage = 7
                 Programmstelle = 12
             ElseIf txtLivorV.Text = "" Then
-                a = 8
+                Detailfrage = 8
                 Programmstelle = 23
             Else
                 Programmstelle = 25
