@@ -152,10 +152,8 @@ Partial Public Class BrasaVex
         Dim st As String
         Dim va As String
         Dim stva As String
-        Dim vamin As Integer
         Dim minva As Integer
         Dim stmax As Integer
-        Dim maxst As Integer
         Dim restmin As Integer
         Dim restmax As Integer
         Dim mindat As Integer

@@ -8,7 +8,6 @@ Partial Public Class BrasaVex
     ''' </summary>
     Private Sub DruckSeite1()
         Dim Text As String 'Text-Variable
-        Dim Textklein As String 'Text-kleinvariable
         Dim ij, l As Integer 'Positionsmarkierer
         Dim Einsatz As String 'Variable für Ersetzen der Eingabefelder
         Dim Marke As String 'Variable für Hilfstext

@@ -10,7 +10,7 @@ Partial Public Class BrasaVex
         'Anweisungstext bereitstellen und alle ZValue holen
         rtfDruck.Rtf = My.Resources.vrl4
         Dim Anweisung As String = rtfDruck.Rtf 'Text-Anweisungsdatei
-        Dim i, Laenge, n As Integer
+        Dim Laenge, n As Integer
         Dim lagerD, Einsatz, lagerZ, ziel As String
         'Blattkopf Filiale f³llen
         Laenge = Len(Anweisung)
@@ -454,7 +454,7 @@ Partial Public Class BrasaVex
 
     Private Sub lblFall_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblFall.LostFocus
         Dim lager As String
-        Dim i, n As Integer
+        Dim i As Integer
 
         'Muster ausgrenzen
         lager = lblFall.Text

@@ -22,7 +22,7 @@ Partial Public Class BrasaVex
         Else
 
             'Vorab alle Zeichen überprüfen
-            Dim lenge, lauf, pruefen, Zeichen As Integer
+            Dim lenge, lauf, Zeichen As Integer
             ' Each branch below rejects a key by setting e.Handled to True, so it never reaches
             ' the text box. Backspace (8) is let through in every step so the user can still
             ' correct input.
@@ -158,9 +158,8 @@ Partial Public Class BrasaVex
                 ' replaces the text with the uppercase letter.
                 Case 10 To 15, 17 To 25
                     txtEingabe.MaxLength = 1
-                    Dim z1 As Integer
-                    z1 = Asc(e.KeyChar)
-                    Select Case z1
+                    Zeichen = Asc(e.KeyChar)
+                    Select Case Zeichen
                         Case 78, 89 ' N, Y
                         Case 42, 8 '*, <--
                         Case 121
@@ -177,11 +176,10 @@ Partial Public Class BrasaVex
                     Picture1.Image = My.Resources.e2
                     Picture1.Visible = True
                     pict = 2
-                    Dim z6 As Integer
-                    z6 = Asc(e.KeyChar)
-                    If z6 >= 48 And z6 <= 54 Then
+                    Zeichen = Asc(e.KeyChar)
+                    If Zeichen >= 48 And Zeichen <= 54 Then
                     Else
-                        Select Case z6
+                        Select Case Zeichen
                             Case 78, 89 ' N, Y
                             Case 42, 8 '*, <--
                             Case Else

@@ -246,15 +246,7 @@ Partial Public Class BrasaVex
                 ' 0.0354)) ^ 1.6) / w. Example with w = 70 and f = 1.4: weight term 0.0423, factor
                 ' term -0.921, denominator -0.0744, quotient 17.24, power 95.1, result about 1.36
                 ' before rund1.
-                Dim potenzGewicht As Single = gewicht(c) ^ (-0.625)
-                Dim gewichtsTerm As Single = potenzGewicht - 0.028
-                Dim expTerm As Single = Math.Exp(-0.89959 * faktor(c + 3))
-                Dim faktorTerm As Single = expTerm * -3.24596
-                Dim produkt As Single = gewichtsTerm * faktorTerm
-                Dim nenner As Single = produkt - 0.0354
-                Dim quotient As Single = -1.2815 / nenner
-                Dim potenz As Single = quotient ^ 1.6
-                faktor(c + 5) = potenz / gewicht(c)
+                faktor(c + 5) = ((-1.2815 / ((gewicht(c) ^ (-0.625) - 0.028) * -3.24596 * Math.Exp(-0.89959 * faktor(c + 3)) - 0.0354)) ^ 1.6) / gewicht(c)
                 faktor(c + 5) = rund1(faktor(c + 5))
             Else
                 faktor(c + 5) = 0
