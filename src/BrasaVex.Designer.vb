@@ -82,5 +82,4 @@ Partial Class BrasaVex
     Friend WithEvents Timer2 As System.Windows.Forms.Timer
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Timer3 As System.Windows.Forms.Timer
-    Private Property xlDecimalSeparator As Object
 End Class

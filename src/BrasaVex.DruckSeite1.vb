@@ -24,8 +24,6 @@ Partial Public Class BrasaVex
             ' Mid returns fewer than four characters, which match no marker.
             Marke = Mid(Text, ij, 4)
             If (Marke = "xy01") Then
-                ' In Visual Basic a name of Nothing compares equal to "", so an unset name also
-                ' prints as a dash.
                 If (liznem <> "") Then
                     Einsatz = liznem
                 Else

@@ -320,8 +320,8 @@ Picture1_Click_Exit:
         AnalogTxt.Text = ""
         Achtung.Visible = False
         AnalogTxt.BackColor = Color.White
-        ' A Khaki background marks the temperature and weight fields as editable. They are locked
-        ' again and get back the standard background.
+        ' A Khaki background marks the fields left out after "*" for the rectal temperature. They
+        ' stay locked and get back the standard background.
         If txtTumg1.BackColor = Color.Khaki Then
             txtTumg1.ReadOnly = True
             txtTumg2.ReadOnly = True

@@ -165,8 +165,6 @@ Err1:
                                 atemp = 37.2
                             End If
                         Else
-                            ' Reading tumg(1) and tumg(2) needs tumg dimensioned up to at least
-                            ' index 2.
                             If tumg(1) <> 99 And tumg(1) > atemp Then
                                 If atemp_alt <> 0 Then
                                     atemp = atemp_alt

@@ -10,10 +10,6 @@ Imports RichTextBoxPrintCtrl
 Partial Public Class BrasaVex
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' InitializeComponent must run before anything touches the controls, because every WithEvents
-    ''' field below is Nothing until it creates and assigns them.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -21,12 +17,7 @@ Partial Public Class BrasaVex
     'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' Try/Finally lets the base form release its handle and child controls even if disposing
-        ' the component container throws.
         Try
-            ' components stays Nothing when no designer component needs a container. When
-            ' disposing is False the call comes from the finalizer, so other managed objects must
-            ' not be touched.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
@@ -38,10 +29,6 @@ Partial Public Class BrasaVex
     'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' WithEvents lets Handles clauses bind to these controls. Assigning a new instance to one of
-    ''' these fields moves those handlers to the new object and detaches them from the old one.
-    ''' </summary>
     Friend WithEvents Picture1 As System.Windows.Forms.PictureBox
     Friend WithEvents frmDialogbox As System.Windows.Forms.GroupBox
     Friend WithEvents grbEingaben As System.Windows.Forms.GroupBox
@@ -101,15 +88,8 @@ Partial Public Class BrasaVex
 
 #Region "Felder"
 
-    ''' <summary>
-    ''' Public fields can be read and written by any code holding this form instance, with no
-    ''' validation on assignment.
-    ''' </summary>
     Public atemp As Single    'Variablendefinition
     Public trek As Single
-    ''' <summary>
-    ''' Both min and max are Single; in VB one As clause applies to every name in the list.
-    ''' </summary>
     Public min, max As Single
     Public Version As String
     Public fallsave As String
@@ -121,30 +101,15 @@ Partial Public Class BrasaVex
     Public pictst As Integer
     Public picotst As Integer
     Public picatst As Integer
-    ''' <summary>
-    ''' VB array bounds are inclusive upper indices, so this holds 18 by 7 strings, indices 0 to 17
-    ''' and 0 to 6.
-    ''' </summary>
     Private kriterium(17, 6) As String
-    ''' <summary>
-    ''' tumg and gewicht each hold four values, indices 0 to 3, although only the inputs suffixed 1
-    ''' and 2 exist as text boxes.
-    ''' </summary>
     Private tumg(3) As Single
     Private gewicht(3) As Single
-    ''' <summary>
-    ''' faktor holds eight values, indices 0 to 7.
-    ''' </summary>
     Private faktor(7) As Single
     Private SchalterPfad As Single
     Private zahl As Integer
     Private yy As Integer
     Public liznem As String
     Public Pfad As String
-    ''' <summary>
-    ''' Unlike livListe1 this field is not WithEvents, so no Handles clause can bind to its events.
-    ''' It is Nothing until code assigns it.
-    ''' </summary>
     Private livListe As ListView
 
 #End Region
