@@ -11,13 +11,13 @@ Partial Public Class BrasaVex
         rtfDruck.Rtf = My.Resources.vrl4
         Dim Anweisung As String = rtfDruck.Rtf 'Text-Anweisungsdatei
         Dim Laenge, n As Integer
-        Dim lagerD, Einsatz, lagerZ, ziel As String
+        Dim lagerD, Einsatz, lagerZ, Marke As String
         'Blattkopf Filiale f³llen
         Laenge = Len(Anweisung)
         n = 1
         Do While n <= Laenge
-            ziel = Mid$(Anweisung, n, 4)
-            Select Case ziel
+            Marke = Mid$(Anweisung, n, 4)
+            Select Case Marke
 
                 Case "xy01" ' Zimmer in Filiale f³llen
                     ' An empty value is printed as " - " so the marker never leaves a gap in the
