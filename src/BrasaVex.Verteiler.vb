@@ -70,8 +70,8 @@ Partial Public Class BrasaVex
                     Detailfrage = 0
                 End If
             Case 7
-                ' Case 7 needs both LivorV and LivorU. LivorV is asked first, and Detailfrage = 8 keeps
-                ' LivorU pending.
+                ' Case 7 needs both LivorV and LivorU. LivorV is asked first, and Detailfrage = 8
+                ' keeps LivorU pending.
                 If txtLivorB.Text <> "N" And txtLivorU.Text = "" And txtLivorV.Text = "" Then
                     Programmstelle = 23
                     Detailfrage = 8
